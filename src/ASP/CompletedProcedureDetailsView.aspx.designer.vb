@@ -9,6 +9,7 @@ Namespace ASP
 <System.Runtime.CompilerServices.CompilerGlobalScope()>
 Public Class insurance_completedproceduredetailsview_aspx
     Inherits Global.NS_DischargeRequest
+    Implements System.Web.SessionState.IRequiresSessionState
 
     Private Shared __initialized As Boolean
     Private Shared __stringResource As Object
@@ -909,7 +910,7 @@ Public Class insurance_completedproceduredetailsview_aspx
         __w.Write("' + '&DoCode=' + '")
         __w.Write(Global.System.Web.HttpUtility.JavaScriptStringEncode(Me.Request("DoCode")))
         __w.Write("' + '&AdmitDate=' + '")
-        __w.Write(Global.System.Web.HttpUtility.JavaScriptStringEncode(Me.Request("DoCode")))
+        __w.Write(Global.System.Web.HttpUtility.JavaScriptStringEncode(Me.Request("AdmitDate")))
         Me.WriteUTF8ResourceString(__w, 10308, 6627, True)
         parameterContainer.Controls(0).RenderControl(__w)
         __w.Write(vbCrLf & "</body>" & vbCrLf & "</html>" & vbCrLf)
