@@ -42,7 +42,7 @@ su postgres -c "psql -qtAc \"SELECT 1 FROM pg_roles WHERE rolname = 'hospital'\"
     su postgres -c "psql -qc \"CREATE ROLE hospital LOGIN PASSWORD 'hospital'\""
 su postgres -c "psql -qtAc \"SELECT 1 FROM pg_database WHERE datname = 'hospital'\"" | grep -q 1 ||
     su postgres -c "psql -qc 'CREATE DATABASE hospital OWNER hospital'"
-PGPASSWORD=hospital psql -q -h 127.0.0.1 -U hospital -d hospital -v ON_ERROR_STOP=1 -f "$ROOT/database/schema.sql"
+PGOPTIONS=--client-min-messages=warning PGPASSWORD=hospital psql -q -h 127.0.0.1 -U hospital -d hospital -v ON_ERROR_STOP=1 -f "$ROOT/database/schema.sql"
 
 # The site: Mono's ASP.NET on a FastCGI socket, nginx in front of it.
 setsid nohup fastcgi-mono-server4 /applications=/:"$SITE"/ /socket=tcp:127.0.0.1:9000 \
@@ -58,6 +58,8 @@ http {
     server {
         listen 127.0.0.1:8080;
         root $SITE;
+        # The query log's print button asks for ../Img/, written for a case-insensitive server.
+        location /Img/ { alias $SITE/img/; }
         location / {
             include /etc/nginx/fastcgi_params;
             fastcgi_param PATH_INFO "";
