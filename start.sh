@@ -12,7 +12,9 @@ PAGE=http://127.0.0.1:8080/Insurance/CompletedProcedureDetailsView.aspx
 stop() {
     for name in nginx mono; do
         if [ -f "$RUN/$name.pid" ]; then
-            kill "$(cat "$RUN/$name.pid")" 2>/dev/null || true
+            pid=$(cat "$RUN/$name.pid")
+            kill "$pid" 2>/dev/null || true
+            for _ in $(seq 1 50); do kill -0 "$pid" 2>/dev/null || break; sleep 0.2; done
             rm -f "$RUN/$name.pid"
         fi
     done
