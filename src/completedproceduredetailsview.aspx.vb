@@ -219,7 +219,6 @@ Partial Public Class NS_DischargeRequest
             Dim objIns As New InsuranceBLL
             Dim dt As New DataTable
             Dim dtPtDetl As New DataTable
-            Dim objGen As New GenFunction
             ' Rows(0) assumes the procedure id returned at least one row. If it did not, the catch
             ' logs the error, the remaining labels stay blank and the grid is not bound.
             dt = objIns.GetInsuranceDetailsByProcedureId(Request.QueryString("Slno").ToString, "", "")
@@ -303,12 +302,6 @@ Partial Public Class NS_DischargeRequest
 
                 lnk_filename.HRef = patienturl & "/" & dt.Rows(0).Item("sfilepath")
 
-                Dim filestart As Integer
-                filestart = dt.Rows(0).Item("sfilepath").ToString.LastIndexOf("/") + 1
-
-                Dim filelen As Integer
-                filelen = dt.Rows(0).Item("sfilepath").ToString.Length - (dt.Rows(0).Item("sfilepath").ToString.LastIndexOf("/") + 1)
-
                 Dim WorstCaseSenarioFileName As String
                 ' Takes the text after the last "/". For "2021/form.pdf" the start is 4+1=5 and
                 ' the length is 13-5=8, giving "form.pdf". With no slash, LastIndexOf is -1, the
@@ -345,12 +338,6 @@ Partial Public Class NS_DischargeRequest
                 patienturl = weblink1 & "/" & PatientFileFolder & hdnPtNo.Value & "/" & hidFolderName.Value.Trim()
 
                 lnk_apprfile.HRef = patienturl & "/" & dt.Rows(0).Item("apprfilepath")
-
-                Dim filestart As Integer
-                filestart = dt.Rows(0).Item("apprfilepath").ToString.LastIndexOf("/") + 1
-
-                Dim filelen As Integer
-                filelen = dt.Rows(0).Item("apprfilepath").ToString.Length - (dt.Rows(0).Item("apprfilepath").ToString.LastIndexOf("/") + 1)
 
                 Dim WorstCaseSenarioFileName As String
                 WorstCaseSenarioFileName = dt.Rows(0).Item("apprfilepath").ToString.Substring(dt.Rows(0).Item("apprfilepath").ToString.LastIndexOf("/") + 1, dt.Rows(0).Item("apprfilepath").ToString.Length - (dt.Rows(0).Item("apprfilepath").ToString.LastIndexOf("/") + 1))
