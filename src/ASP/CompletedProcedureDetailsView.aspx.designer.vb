@@ -602,8 +602,7 @@ Public Class insurance_completedproceduredetailsview_aspx
         CType(ctrl, IAttributeAccessor).SetAttribute("style", "border: none;")
         Dim parser As IParserAccessor = ctrl
         parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                "))
-        Dim dischargeDate As HtmlInputText = Me.__BuildControltxt_DischargeDate()
-        parser.AddParsedSubObject(dischargeDate)
+        parser.AddParsedSubObject(Me.__BuildControltxt_DischargeDate())
         parser.AddParsedSubObject(New LiteralControl(vbCrLf & "            "))
         Return ctrl
     End Function
@@ -668,9 +667,8 @@ Public Class insurance_completedproceduredetailsview_aspx
         ctrl.ID = "op_DischargeReason"
         CType(ctrl, IAttributeAccessor).SetAttribute("class", "input_allocate bedshift_popup_txt2")
         CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 100%; display: none")
-        Dim recovered As ListItem = Me.__BuildControl__control50()
         Dim parser As IParserAccessor = ctrl
-        parser.AddParsedSubObject(recovered)
+        parser.AddParsedSubObject(Me.__BuildControl__control50())
         parser.AddParsedSubObject(Me.__BuildControl__control51())
         parser.AddParsedSubObject(Me.__BuildControl__control52())
         parser.AddParsedSubObject(Me.__BuildControl__control53())
@@ -688,8 +686,7 @@ Public Class insurance_completedproceduredetailsview_aspx
         CType(ctrl, IAttributeAccessor).SetAttribute("style", "display: none")
         Dim parser As IParserAccessor = ctrl
         parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                        "))
-        Dim reasonSelect As HtmlSelect = Me.__BuildControlop_DischargeReason()
-        parser.AddParsedSubObject(reasonSelect)
+        parser.AddParsedSubObject(Me.__BuildControlop_DischargeReason())
         parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                    "))
         Return ctrl
     End Function
@@ -892,9 +889,8 @@ Public Class insurance_completedproceduredetailsview_aspx
     <DebuggerNonUserCode()>
     Private Sub __BuildControlTree(ByVal __ctrl As insurance_completedproceduredetailsview_aspx)
         Me.InitializeCulture()
-        Dim form As HtmlForm = Me.__BuildControlDischargeRequest()
         Dim parser As IParserAccessor = __ctrl
-        parser.AddParsedSubObject(form)
+        parser.AddParsedSubObject(Me.__BuildControlDischargeRequest())
         __ctrl.SetRenderMethodDelegate(New RenderMethod(AddressOf Me.__Render__control1))
     End Sub
 
