@@ -48,8 +48,8 @@ Partial Public Class NS_DischargeRequest
                 Throw New Exception("Field HOC_WEB_IMAGEPATH in hospital table is empty")
             End If
 
-            Dim weblink2 As String
-            weblink2 = dtweblink.Rows(0).Item(0).ToString
+            Dim weblink As String
+            weblink = dtweblink.Rows(0).Item(0).ToString
 
             hidFolderName.Value = "ProcedureRequest"
 
@@ -72,7 +72,7 @@ Partial Public Class NS_DischargeRequest
 
             ' A missing Pt_No query value throws here and ends in the catch without rendering the
             ' log.
-            path = weblink2 & "/" & PatientFileFolder & Request.QueryString("Pt_No").ToString & "/" & hidFolderName.Value.Trim()
+            path = weblink & "/" & PatientFileFolder & Request.QueryString("Pt_No").ToString & "/" & hidFolderName.Value.Trim()
             dt = objins.GetQueryData(Request.QueryString("Slno"), "R", "")
             Dim strtable As String
 
@@ -277,8 +277,8 @@ Partial Public Class NS_DischargeRequest
                 Throw New Exception("Field HOC_WEB_IMAGEPATH in hospital table is empty")
             End If
 
-            Dim weblink1 As String
-            weblink1 = dt1.Rows(0).Item(0).ToString
+            Dim weblink As String
+            weblink = dt1.Rows(0).Item(0).ToString
 
             If Not IsDBNull(dt.Rows(0).Item("sfilepath")) Then
 
@@ -298,7 +298,7 @@ Partial Public Class NS_DischargeRequest
                         PatientFileFolder = PatientFileFolder & "/"
                     End If
                 End If
-                patienturl = weblink1 & "/" & PatientFileFolder & hdnPtNo.Value & "/" & hidFolderName.Value.Trim()
+                patienturl = weblink & "/" & PatientFileFolder & hdnPtNo.Value & "/" & hidFolderName.Value.Trim()
 
                 lnk_filename.HRef = patienturl & "/" & dt.Rows(0).Item("sfilepath")
 
@@ -335,7 +335,7 @@ Partial Public Class NS_DischargeRequest
                         PatientFileFolder = PatientFileFolder & "/"
                     End If
                 End If
-                patienturl = weblink1 & "/" & PatientFileFolder & hdnPtNo.Value & "/" & hidFolderName.Value.Trim()
+                patienturl = weblink & "/" & PatientFileFolder & hdnPtNo.Value & "/" & hidFolderName.Value.Trim()
 
                 lnk_apprfile.HRef = patienturl & "/" & dt.Rows(0).Item("apprfilepath")
 
@@ -365,8 +365,8 @@ Partial Public Class NS_DischargeRequest
             grdProcDetls.DataBind()
 
         Catch ex As Exception
-            Dim objGen1 As New GenFunction
-            objGen1.AddToLogFile("Method : " + System.Reflection.MethodBase.GetCurrentMethod().Name + " , Exception: " + ex.Message + " Exception Path : " + HttpContext.Current.Request.RawUrl, ex, "", "")
+            Dim objGen As New GenFunction
+            objGen.AddToLogFile("Method : " + System.Reflection.MethodBase.GetCurrentMethod().Name + " , Exception: " + ex.Message + " Exception Path : " + HttpContext.Current.Request.RawUrl, ex, "", "")
         End Try
     End Sub
 
