@@ -38,11 +38,10 @@ Partial Public Class NS_DischargeRequest
         Try
             Dim dt As DataTable
             Dim path As String
-            Dim objWebIns As New InsuranceBLL
             Dim dtweblink As DataTable
             ' An empty result throws on Rows(0). The catch below logs it, and divDetails then
             ' keeps whatever it already held.
-            dtweblink = objWebIns.Getweblink()
+            dtweblink = objins.Getweblink()
 
             If IsDBNull(dtweblink.Rows(0).Item(0)) Then
                 Throw New Exception("Field HOC_WEB_IMAGEPATH in hospital table is empty")
@@ -267,18 +266,17 @@ Partial Public Class NS_DischargeRequest
             End If
 
             'Getting the claim form from the Patientdocs directory
-            Dim objIns1 As New InsuranceBLL
-            Dim dt1 As DataTable
-            dt1 = objIns1.Getweblink()
+            Dim dtweblink As DataTable
+            dtweblink = objIns.Getweblink()
 
             ' A DBNull web path stops the rest of the load, including the query log call and the
             ' grid binding.
-            If IsDBNull(dt1.Rows(0).Item(0)) Then
+            If IsDBNull(dtweblink.Rows(0).Item(0)) Then
                 Throw New Exception("Field HOC_WEB_IMAGEPATH in hospital table is empty")
             End If
 
             Dim weblink As String
-            weblink = dt1.Rows(0).Item(0).ToString
+            weblink = dtweblink.Rows(0).Item(0).ToString
 
             If Not IsDBNull(dt.Rows(0).Item("sfilepath")) Then
 
